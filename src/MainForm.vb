@@ -1,0 +1,38 @@
+Public Class MainForm
+
+    Private Sub updateText()
+        Dim entries As List(Of CodeEntry) = ResourceHost.Dialogs.ResourceForm.ErrorData
+        ' Widest code name, so padding puts every value in one column.
+        Dim maxLen As Integer = 0
+        For Each i As CodeEntry In entries
+            If i.errorCode.Length > maxLen Then maxLen = i.errorCode.Length
+        Next
+
+        Dim lineFormat As String = ""
+        If FormatCRadio.Checked Then
+            lineFormat = "#define {0} 0x{1}"
+        ElseIf FormatBRadio.Checked Then
+            lineFormat = "{0}{1}"
+        ElseIf FormatPRadio.Checked Then
+            lineFormat = "{0} : 0x{1};"
+        End If
+
+        OutputBox.Clear()
+        For Each ec As CodeEntry In entries
+            ' PadLeft never truncates, so a negative value prints all sixteen hex digits.
+            OutputBox.AppendText(String.Format(lineFormat, ec.errorCode.PadRight(maxLen, " "c), "0x" + Convert.ToString(CLng(ec.errorValue), 16).ToUpper().PadLeft(8, "0"c)) & vbNewLine)
+        Next
+    End Sub
+
+    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Icon = AppResources.AppIcon
+    End Sub
+
+    ''' <summary>
+    ''' A switch raises CheckedChanged on both the cleared and the newly checked button, so the list
+    ''' is rebuilt twice.
+    ''' </summary>
+    Private Sub chset(ByVal sender As Object, ByVal e As EventArgs) Handles FormatPRadio.CheckedChanged, FormatBRadio.CheckedChanged, FormatCRadio.CheckedChanged
+        updateText()
+    End Sub
+End Class
