@@ -89,7 +89,7 @@ Partial Class AboutDialog
         '
         'IconPicture
         '
-        Me.IconPicture.Image = Global.Resources.WrenchIcon_64x63
+        Me.IconPicture.Image = Global.CodeViewer.AppResources.WrenchIcon_64x63
         Me.IconPicture.Location = New System.Drawing.Point(102, 12)
         Me.IconPicture.Name = "IconPicture"
         Me.IconPicture.Size = New System.Drawing.Size(64, 63)

@@ -1,11 +1,11 @@
 Public Class MainForm
 
     Private Sub updateText()
-        Dim entries As List(Of CodeEntry) = ResourceHost.Dialogs.ResourceForm.ErrorData
+        Dim entries As List(Of CodeEntry) = My.Forms.MainForm2.Entries
         ' Widest code name, so padding puts every value in one column.
         Dim maxLen As Integer = 0
         For Each i As CodeEntry In entries
-            If i.errorCode.Length > maxLen Then maxLen = i.errorCode.Length
+            If i.Name.Length > maxLen Then maxLen = i.Name.Length
         Next
 
         Dim lineFormat As String = ""
@@ -20,7 +20,7 @@ Public Class MainForm
         OutputBox.Clear()
         For Each ec As CodeEntry In entries
             ' PadLeft never truncates, so a negative value prints all sixteen hex digits.
-            OutputBox.AppendText(String.Format(lineFormat, ec.errorCode.PadRight(maxLen, " "c), "0x" + Convert.ToString(CLng(ec.errorValue), 16).ToUpper().PadLeft(8, "0"c)) & vbNewLine)
+            OutputBox.AppendText(String.Format(lineFormat, ec.Name.PadRight(maxLen, " "c), "0x" + Convert.ToString(CLng(ec.DataOffset), 16).ToUpper().PadLeft(8, "0"c)) & vbNewLine)
         Next
     End Sub
 

@@ -471,11 +471,11 @@ Public Class MainForm2
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutMenuItem.Click
-        Dim l As DialogResult = ResourceHost.Dialogs.Documentation.ShowDialog
+        Dim l As DialogResult = My.Forms.AboutDialog.ShowDialog
     End Sub
 
     Private Sub btnAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutButton.Click
-        ResourceHost.Dialogs.Documentation.ShowDialog()
+        My.Forms.AboutDialog.ShowDialog()
     End Sub
 
     Private Sub NewResourceFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewFileMenuItem.Click
