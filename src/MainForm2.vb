@@ -60,7 +60,7 @@ Public Class MainForm2
             ReDim Preserve tmp(2)
             i2 = FS.Read(tmp, 0, 3)
             TM.Ext = System.Text.ASCIIEncoding.ASCII.GetString(tmp)
-            If (TM.Ext <> ".bmp") And (TM.Ext <> ".BMP") Then Check = False
+            If (TM.Ext <> "bmp") And (TM.Ext <> "BMP") Then Check = False
             Entries.Add(TM)
         Loop
         If Check = False Then
@@ -99,9 +99,9 @@ Public Class MainForm2
         df = ResourceGrid.Rows.Add()
         ResourceGrid.Item("colID", df).Value = Index
         ResourceGrid.Item("colName", df).Value = cf.Name
-        If cf.Ext = ".bmp" Then
+        If cf.Ext = "bmp" Then
             ResourceGrid.Item("colType", df).Value = "Bitmap Image"
-        ElseIf cf.Ext = ".BMP" Then
+        ElseIf cf.Ext = "BMP" Then
             ResourceGrid.Item("colType", df).Value = "Bitmap Image"
         Else
             ResourceGrid.Item("colType", df).Value = "Unknown"
@@ -128,14 +128,14 @@ Public Class MainForm2
     End Sub
 
     ''' <summary>
-    ''' Previews an entry as an RGB565 image. Only the uppercase ".BMP" extension is accepted here.
+    ''' Previews an entry as an RGB565 image. Only the uppercase "BMP" extension is accepted here.
     ''' </summary>
     Private Sub btnView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewButton.Click
         Dim FORM_Viewer As New ImagePreviewForm
         If ResourceGrid.SelectedRows.Count = 0 Then Exit Sub
         Dim selectedIndex As Integer = ResourceGrid.SelectedRows.Item(0).Cells("colID").Value
         Dim tmpBin() As Byte = Entries(selectedIndex).Data
-        If Entries(selectedIndex).Ext <> ".BMP" Then
+        If Entries(selectedIndex).Ext <> "BMP" Then
             With MsgBox("Unsupported file format", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
             End With
             Exit Sub
