@@ -66,6 +66,7 @@ Public Class MainForm2
         If Check = False Then
             With MsgBox("File format error", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
             End With
+            Entries.Clear()
             FS.Close()
             Exit Sub
         End If
@@ -75,6 +76,7 @@ Public Class MainForm2
             If CLng(F.DataOffset) + CLng(F.DataLen) > FS.Length Then
                 With MsgBox("File format error", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
                 End With
+                Entries.Clear()
                 FS.Close()
                 Exit Sub
             End If
