@@ -38,7 +38,7 @@ Public Class ImageConverterForm
         For y As Integer = 0 To bm.Height - 1
             For x As Integer = 0 To bm.Width - 1
                 Dim c As Color = bm.GetPixel(x, y)
-                Dim pixel As Integer = (c.R >> 3) << 11 Or (c.G >> 2) << 5 Or (c.B >> 3)
+                Dim pixel As Integer = (CInt(c.R) >> 3) << 11 Or (CInt(c.G) >> 2) << 5 Or (CInt(c.B) >> 3)
                 BitConverter.GetBytes(CUShort(pixel)).CopyTo(data, ctr)
                 ctr += 2
             Next
