@@ -126,7 +126,7 @@ Public Class MainForm2
     End Sub
 
     Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpButton.Click
-        Dim h As System.Diagnostics.Process = System.Diagnostics.Process.Start("Help.chm")
+        Dim h As System.Diagnostics.Process = Desktop.Open("Help.chm")
     End Sub
 
     ''' <summary>
