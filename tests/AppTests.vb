@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The start, Help, About and Exit. What the program hands to the desktop goes to xdg-open under
 ''' Mono; a recording xdg-open, put first on PATH once, writes its arguments to Record.

@@ -9,7 +9,7 @@ Public Class EditorTests
     Private ReadOnly Ok As Byte() = {1, 2, 3, 4}
 
     Private Function Rows(editor As MainForm2, column As String) As String()
-        Return editor.ResourceGrid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(column).Value.ToString())).ToArray()
+        Return editor.ResourceGrid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(column).Value.ToString()).ToArray()
     End Function
 
     Private Sub SelectRow(editor As MainForm2, index As Integer)
