@@ -452,13 +452,15 @@ Public Class MainForm2
             End If
             ReDim Preserve buffer(3)
             Dim b As Integer = FF.Read(buffer, 0, buffer.Length)
-            tmp.DataLen = BitConverter.ToUInt32(buffer, 0)
+            tmp2.DataLen = BitConverter.ToUInt32(buffer, 0)
             Dim c As Integer = FF.Read(buffer, 0, 4)
-            tmp.DataOffset = BitConverter.ToUInt32(buffer, 0)
+            tmp2.DataOffset = BitConverter.ToUInt32(buffer, 0)
             ' Long arithmetic keeps the bounds check from overflowing.
-            If CLng(tmp.DataOffset) + CLng(tmp.DataLen) > FF.Length Then
+            If CLng(tmp2.DataOffset) + CLng(tmp2.DataLen) > FF.Length Then
                 Throw New IO.InvalidDataException("File format error")
             End If
+            tmp.DataLen = tmp2.DataLen
+            tmp.DataOffset = tmp2.DataOffset
             ReDim Preserve tmp.Data(tmp.DataLen - 1)
             Dim boxoffset As Long = FF.Seek(tmp.DataOffset, IO.SeekOrigin.Begin)
             Dim d As Integer = FF.Read(tmp.Data, 0, tmp.Data.Length)

@@ -152,14 +152,19 @@ Public Class EditorTests
         Dim newData As Byte() = {9, 8, 7, 6, 5, 4}
         Dim other As String = Path.Combine(Folder, "other.bmp")
         File.WriteAllBytes(other, EntryFile("PNG", "x", Ok))
+        Dim truncated As String = Path.Combine(Folder, "short.bmp")
+        File.WriteAllBytes(truncated, EntryFile("BMP", "x", Ok, 5))
         Dim good As String = Path.Combine(Folder, "new.bmp")
         File.WriteAllBytes(good, EntryFile("BMP", "new", newData))
-        Dim answers As New Answerer(FileName(other), Press("OK"), FileName(good))
+        Dim answers As New Answerer(FileName(other), Press("OK"), FileName(truncated), Press("OK"), FileName(good))
         editor.ReplaceButton.PerformClick()
+        editor.ReplaceButton.PerformClick()
+        ' A rejected file leaves the entry's offset and length as they were.
         Assert.Equal(Logo, editor.Entries(0).Data)
+        Assert.Equal({43UI, 10UI}, {editor.Entries(0).DataOffset, editor.Entries(0).DataLen})
         editor.ReplaceButton.PerformClick()
         answers.Finish()
-        Assert.Equal({"File Type Mismatch"}, answers.Messages)
+        Assert.Equal({"File Type Mismatch", "Failed to replace your resource" & vbCrLf & "Check your resource files."}, answers.Messages)
         Assert.Equal(newData, editor.Entries(0).Data)
         Assert.Equal({"0x0000002B", "0x00000031"}, Rows(editor, "colOffset"))
     End Sub
