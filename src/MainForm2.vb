@@ -158,6 +158,11 @@ Public Class MainForm2
         Dim TMPPIC As UInt16
         Dim SizeW As UInt16 = BitConverter.ToUInt16(tmpC, 4)
         Dim SizeH As UInt16 = BitConverter.ToUInt16(tmpC, 2)
+        If tmpC.Length < 6 + 2 * CLng(SizeW) * SizeH Then
+            With MsgBox("File format error", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
+            End With
+            Exit Sub
+        End If
         Dim bm As New Bitmap(SizeW, SizeH)
         For I1 = 0 To bm.Height - 1
             For j As Integer = 0 To bm.Width - 1
@@ -335,7 +340,7 @@ Public Class MainForm2
         If SSF.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
         Dim FF As IO.FileStream = Nothing
         Try
-            FF = New IO.FileStream(SSF.FileName, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
+            FF = New IO.FileStream(SSF.FileName, IO.FileMode.Create, IO.FileAccess.Write)
             Dim buffer() As Byte = System.Text.ASCIIEncoding.ASCII.GetBytes(F.Ext)
             FF.Write(buffer, 0, buffer.Length)
             buffer = BitConverter.GetBytes(F.DataLen)
@@ -372,7 +377,7 @@ Public Class MainForm2
         Dim FS As IO.FileStream = Nothing
         Dim buffer() As Byte = Nothing
         Try
-            FS = New IO.FileStream(SF.FileName, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
+            FS = New IO.FileStream(SF.FileName, IO.FileMode.Create, IO.FileAccess.Write)
             buffer = System.Text.ASCIIEncoding.ASCII.GetBytes("VRF")
             FS.Write(buffer, 0, buffer.Length)
             FS.WriteByte(1)
