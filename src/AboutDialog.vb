@@ -16,7 +16,7 @@ Public Class AboutDialog
     ''' <summary>
     ''' WebsiteLink is left out, so clicking it sends mail rather than closing the box.
     ''' </summary>
-    Private Sub About_Deactivate(sender As Object, e As MouseEventArgs) Handles MyBase.MouseDown, BackgroundPicture.MouseDown, TitleLabel.MouseDown, DescriptionLabel.MouseDown, HeadingLabel.MouseDown, IconPicture.MouseDown
+    Private Sub About_MouseDown(sender As Object, e As MouseEventArgs) Handles MyBase.MouseDown, BackgroundPicture.MouseDown, TitleLabel.MouseDown, DescriptionLabel.MouseDown, HeadingLabel.MouseDown, IconPicture.MouseDown
         Me.Close()
     End Sub
 

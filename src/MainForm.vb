@@ -32,7 +32,7 @@ Public Class MainForm
     ''' A switch raises CheckedChanged on both the cleared and the newly checked button, so the list
     ''' is rebuilt twice.
     ''' </summary>
-    Private Sub chset(ByVal sender As Object, ByVal e As EventArgs) Handles FormatPRadio.CheckedChanged, FormatBRadio.CheckedChanged, FormatCRadio.CheckedChanged
+    Private Sub FormatRadio_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles FormatPRadio.CheckedChanged, FormatBRadio.CheckedChanged, FormatCRadio.CheckedChanged
         updateText()
     End Sub
 End Class

@@ -6,7 +6,7 @@
 Public Class MainForm2
     Public Entries As New List(Of CodeEntry)
 
-    Private Sub FORM_main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub MainForm2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Icon = AppResources.AppIcon
     End Sub
 
@@ -15,7 +15,7 @@ Public Class MainForm2
     ''' entry data. Entries and the grid are cleared before parsing, so a format error leaves both
     ''' empty.
     ''' </summary>
-    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenButton.Click
+    Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenButton.Click
         Dim FF As New OpenFileDialog
         FF.Filter = "VTFT Resource File (.vtftres)|*.vtftres"
         If FF.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
@@ -86,7 +86,7 @@ Public Class MainForm2
         Next
         For ii As Integer = 0 To Entries.Count - 1
             TM = Entries(ii)
-            ADD_TO_GRID(TM, ii)
+            AddToGrid(TM, ii)
         Next
 
         FS.Close()
@@ -96,7 +96,7 @@ Public Class MainForm2
     ''' Appends one grid row. Index must be the entry's position in Entries, because other handlers
     ''' read it back from colID. Offsets show as 8 uppercase hex digits, e.g. 43 as 0x0000002B.
     ''' </summary>
-    Private Sub ADD_TO_GRID(ByVal cf As CodeEntry, ByVal Index As Integer)
+    Private Sub AddToGrid(ByVal cf As CodeEntry, ByVal Index As Integer)
         Dim df As Integer
         df = ResourceGrid.Rows.Add()
         ResourceGrid.Item("colID", df).Value = Index
@@ -315,7 +315,7 @@ Public Class MainForm2
             ReDim Preserve tmp.Data(tmp.DataLen - 1)
             Dim l As Integer = ff.Read(tmp.Data, 0, tmp.DataLen)
             Entries.Add(tmp)
-            ADD_TO_GRID(tmp, Entries.Count - 1)
+            AddToGrid(tmp, Entries.Count - 1)
             RecalculateOffsets()
         Catch ex As Exception
 
