@@ -21,6 +21,6 @@ Public Class AboutDialog
     End Sub
 
     Private Sub WebsiteLink_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles WebsiteLink.LinkClicked
-        Dim GoHere = Desktop.Open("mailto:author@mail.example")
+        Desktop.Open("mailto:author@mail.example")
     End Sub
 End Class

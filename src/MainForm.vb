@@ -19,8 +19,7 @@ Public Class MainForm
 
         OutputBox.Clear()
         For Each ec As CodeEntry In entries
-            ' PadLeft never truncates, so a negative value prints all sixteen hex digits.
-            OutputBox.AppendText(String.Format(lineFormat, ec.Name.PadRight(maxLen, " "c), Convert.ToString(CLng(ec.DataOffset), 16).ToUpper().PadLeft(8, "0"c)) & vbNewLine)
+            OutputBox.AppendText(String.Format(lineFormat, ec.Name.PadRight(maxLen, " "c), Convert.ToString(ec.DataOffset, 16).ToUpper().PadLeft(8, "0"c)) & vbNewLine)
         Next
     End Sub
 

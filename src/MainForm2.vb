@@ -29,7 +29,6 @@ Public Class MainForm2
         ok = False
         Dim tmp4(3) As Byte
         Dim tmp As Byte() = Nothing
-        Dim i2 As Integer
         Dim TM As CodeEntry
         Entries.Clear()
         ResourceGrid.Rows.Clear()
@@ -45,20 +44,20 @@ Public Class MainForm2
             If TM.EndMark = &H80 Then
                 ok = True
             End If
-            i2 = FS.Read(tmp4, 0, 4)
+            FS.Read(tmp4, 0, 4)
             TM.DataOffset = BitConverter.ToUInt32(tmp4, 0)
-            i2 = FS.Read(tmp4, 0, 4)
+            FS.Read(tmp4, 0, 4)
             TM.DataLen = BitConverter.ToUInt32(tmp4, 0)
             DataLen = FS.ReadByte
             ReDim Preserve tmp(DataLen - 1)
-            i2 = FS.Read(tmp, 0, DataLen)
+            FS.Read(tmp, 0, DataLen)
 
             TM.Name = System.Text.ASCIIEncoding.ASCII.GetString(tmp)
             DataLen = FS.ReadByte
             ' The extension is always stored as exactly 3 bytes.
             If DataLen <> &H3 Then Check = False
             ReDim Preserve tmp(2)
-            i2 = FS.Read(tmp, 0, 3)
+            FS.Read(tmp, 0, 3)
             TM.Ext = System.Text.ASCIIEncoding.ASCII.GetString(tmp)
             If (TM.Ext <> "bmp") And (TM.Ext <> "BMP") Then Check = False
             Entries.Add(TM)
@@ -81,8 +80,8 @@ Public Class MainForm2
                 Exit Sub
             End If
             ReDim Preserve F.Data(F.DataLen - 1)
-            i2 = FS.Seek(F.DataOffset, IO.SeekOrigin.Begin)
-            i2 = FS.Read(F.Data, 0, F.Data.Length)
+            FS.Seek(F.DataOffset, IO.SeekOrigin.Begin)
+            FS.Read(F.Data, 0, F.Data.Length)
         Next
         For ii As Integer = 0 To Entries.Count - 1
             TM = Entries(ii)
@@ -126,7 +125,7 @@ Public Class MainForm2
     End Sub
 
     Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpButton.Click
-        Dim h As System.Diagnostics.Process = Desktop.Open("Help.chm")
+        Desktop.Open("Help.chm")
     End Sub
 
     ''' <summary>
@@ -136,13 +135,12 @@ Public Class MainForm2
         Dim FORM_Viewer As New ImagePreviewForm
         If ResourceGrid.SelectedRows.Count = 0 Then Exit Sub
         Dim selectedIndex As Integer = ResourceGrid.SelectedRows.Item(0).Cells("colID").Value
-        Dim tmpBin() As Byte = Entries(selectedIndex).Data
+        Dim tmpC() As Byte = Entries(selectedIndex).Data
         If Entries(selectedIndex).Ext <> "BMP" Then
             With MsgBox("Unsupported file format", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
             End With
             Exit Sub
         End If
-        Dim tmpC As Byte() = tmpBin
         ' Data layout: byte 1 is bits per pixel, bytes 2-3 height, bytes 4-5 width, then pixels
         ' from byte 6, two bytes each, row by row. A W x H image needs 6 + 2 x W x H bytes.
         If tmpC(1) <> 16 Then
@@ -186,13 +184,13 @@ Public Class MainForm2
             ' YC is one border width and XC the caption height, both taken from the gap between
             ' outer and client size. The window is sized to leave 12 pixels on every side of the
             ' picture box.
-            YC = CInt(.Width - .ClientSize.Width) / 2
+            YC = (.Width - .ClientSize.Width) / 2
             XC = .Height - .ClientSize.Height - 2 * YC
             .Width = YC + 12 + .PictureBox1.Width + 12 + YC
             .Height = XC + YC + 12 + .PictureBox1.Height + 12 + YC
         End With
 
-        Dim CH As DialogResult = FORM_Viewer.ShowDialog
+        FORM_Viewer.ShowDialog()
     End Sub
 
     Private Sub dgv_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ResourceGrid.MouseDoubleClick
@@ -201,7 +199,7 @@ Public Class MainForm2
 
     Private Sub btnGenerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GenerateButton.Click
         Dim GenerateForm As New MainForm
-        Dim result As DialogResult = GenerateForm.ShowDialog
+        GenerateForm.ShowDialog()
         GenerateForm.Dispose()
     End Sub
 
@@ -213,17 +211,13 @@ Public Class MainForm2
     ''' </summary>
     Public Sub RecalculateOffsets()
         If Entries.Count = 0 Then Exit Sub
-        Dim hOffset As Integer = 0
         Dim NamesLen As Integer = 0
         For ii As Integer = 0 To Entries.Count - 1
-            Dim tmp As CodeEntry = Entries(ii)
-            NamesLen += 15 + tmp.Name.Length
+            NamesLen += 15 + Entries(ii).Name.Length
         Next
-        Dim tmpD As CodeEntry = Entries(0)
-        tmpD.DataOffset = 7 + NamesLen
+        Entries(0).DataOffset = 7 + NamesLen
         For ii As Integer = 1 To Entries.Count - 1
-            Dim tmp As CodeEntry = Entries(ii)
-            tmp.DataOffset = Entries(ii - 1).DataOffset + Entries(ii - 1).Data.Length
+            Entries(ii).DataOffset = Entries(ii - 1).DataOffset + Entries(ii - 1).Data.Length
         Next
         ' Rows are matched to entries through colID, not by row position.
         For Each Row As DataGridViewRow In ResourceGrid.Rows
@@ -273,7 +267,7 @@ Public Class MainForm2
 
     Private Sub btnImageToRes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImageToResButton.Click
         Dim SSF2 As New ImageConverterForm
-        Dim a As DialogResult = SSF2.ShowDialog
+        SSF2.ShowDialog()
 
     End Sub
 
@@ -294,26 +288,26 @@ Public Class MainForm2
         Try
             ff = New IO.FileStream(OF7.FileName, IO.FileMode.Open, IO.FileAccess.Read)
             ReDim Preserve tmpA(2)
-            Dim a As Integer = ff.Read(tmpA, 0, 3)
+            ff.Read(tmpA, 0, 3)
             tmp.Ext = System.Text.ASCIIEncoding.ASCII.GetString(tmpA)
 
             ReDim Preserve tmpA(3)
 
-            Dim abc As Integer = ff.Read(tmpA, 0, 4)
+            ff.Read(tmpA, 0, 4)
             tmp.DataLen = BitConverter.ToUInt32(tmpA, 0)
-            Dim j As Integer = ff.Read(tmpA, 0, 4)
+            ff.Read(tmpA, 0, 4)
             tmp.DataOffset = BitConverter.ToUInt32(tmpA, 0)
 
             len = ff.ReadByte
             ReDim Preserve tmpA(len - 1)
-            Dim k As Integer = ff.Read(tmpA, 0, len)
+            ff.Read(tmpA, 0, len)
             tmp.Name = System.Text.ASCIIEncoding.ASCII.GetString(tmpA)
             ' Rejects a length larger than the bytes left in the file.
             If CLng(tmp.DataLen) > ff.Length - ff.Position Then
                 Throw New IO.InvalidDataException("File format error")
             End If
             ReDim Preserve tmp.Data(tmp.DataLen - 1)
-            Dim l As Integer = ff.Read(tmp.Data, 0, tmp.DataLen)
+            ff.Read(tmp.Data, 0, tmp.DataLen)
             Entries.Add(tmp)
             AddToGrid(tmp, Entries.Count - 1)
             RecalculateOffsets()
@@ -447,7 +441,7 @@ Public Class MainForm2
         Try
             FF = New IO.FileStream(OF5.FileName, IO.FileMode.Open, IO.FileAccess.Read)
             ReDim Preserve buffer(2)
-            Dim a As Integer = FF.Read(buffer, 0, 3)
+            FF.Read(buffer, 0, 3)
             magic = System.Text.ASCIIEncoding.ASCII.GetString(buffer)
             If magic <> tmp.Ext Then
                 With MsgBox("File Type Mismatch", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
@@ -456,9 +450,9 @@ Public Class MainForm2
                 Exit Sub
             End If
             ReDim Preserve buffer(3)
-            Dim b As Integer = FF.Read(buffer, 0, buffer.Length)
+            FF.Read(buffer, 0, buffer.Length)
             tmp2.DataLen = BitConverter.ToUInt32(buffer, 0)
-            Dim c As Integer = FF.Read(buffer, 0, 4)
+            FF.Read(buffer, 0, 4)
             tmp2.DataOffset = BitConverter.ToUInt32(buffer, 0)
             ' Long arithmetic keeps the bounds check from overflowing.
             If CLng(tmp2.DataOffset) + CLng(tmp2.DataLen) > FF.Length Then
@@ -467,8 +461,8 @@ Public Class MainForm2
             tmp.DataLen = tmp2.DataLen
             tmp.DataOffset = tmp2.DataOffset
             ReDim Preserve tmp.Data(tmp.DataLen - 1)
-            Dim boxoffset As Long = FF.Seek(tmp.DataOffset, IO.SeekOrigin.Begin)
-            Dim d As Integer = FF.Read(tmp.Data, 0, tmp.Data.Length)
+            FF.Seek(tmp.DataOffset, IO.SeekOrigin.Begin)
+            FF.Read(tmp.Data, 0, tmp.Data.Length)
             RecalculateOffsets()
 
         Catch ex As Exception
@@ -480,7 +474,7 @@ Public Class MainForm2
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutMenuItem.Click
-        Dim l As DialogResult = My.Forms.AboutDialog.ShowDialog
+        My.Forms.AboutDialog.ShowDialog()
     End Sub
 
     Private Sub btnAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutButton.Click
