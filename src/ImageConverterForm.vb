@@ -13,8 +13,7 @@ Public Class ImageConverterForm
             PreviewPicture.Image = New Bitmap(OF1.FileName)
             ImageName = IO.Path.GetFileNameWithoutExtension(OF1.FileName)
         Catch ex As Exception
-            With MsgBox("Open Error:" + ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
-            End With
+            MsgBox("Open Error:" + ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
         End Try
     End Sub
 
@@ -57,8 +56,7 @@ Public Class ImageConverterForm
             FF.Write(name, 0, name.Length)
             FF.Write(data, 0, data.Length)
         Catch ex As Exception
-            With MsgBox("Failed to Convert Image", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
-            End With
+            MsgBox("Failed to Convert Image", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
         Finally
             If FF IsNot Nothing Then FF.Close()
         End Try

@@ -63,8 +63,7 @@ Public Class MainForm2
             Entries.Add(TM)
         Loop
         If Check = False Then
-            With MsgBox("File format error", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
-            End With
+            MsgBox("File format error", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
             Entries.Clear()
             FS.Close()
             Exit Sub
@@ -73,8 +72,7 @@ Public Class MainForm2
             ' Widened to Long so adding two 32-bit values cannot overflow before the comparison
             ' with the file length.
             If CLng(F.DataOffset) + CLng(F.DataLen) > FS.Length Then
-                With MsgBox("File format error", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
-                End With
+                MsgBox("File format error", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
                 Entries.Clear()
                 FS.Close()
                 Exit Sub
@@ -137,15 +135,13 @@ Public Class MainForm2
         Dim selectedIndex As Integer = ResourceGrid.SelectedRows.Item(0).Cells("colID").Value
         Dim tmpC() As Byte = Entries(selectedIndex).Data
         If Entries(selectedIndex).Ext <> "BMP" Then
-            With MsgBox("Unsupported file format", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
-            End With
+            MsgBox("Unsupported file format", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
             Exit Sub
         End If
         ' Data layout: byte 1 is bits per pixel, bytes 2-3 height, bytes 4-5 width, then pixels
         ' from byte 6, two bytes each, row by row. A W x H image needs 6 + 2 x W x H bytes.
         If tmpC(1) <> 16 Then
-            With MsgBox("Image must be 16-bit", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
-            End With
+            MsgBox("Image must be 16-bit", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
             Exit Sub
         End If
 
@@ -157,8 +153,7 @@ Public Class MainForm2
         Dim SizeW As UInt16 = BitConverter.ToUInt16(tmpC, 4)
         Dim SizeH As UInt16 = BitConverter.ToUInt16(tmpC, 2)
         If tmpC.Length < 6 + 2 * CLng(SizeW) * SizeH Then
-            With MsgBox("File format error", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
-            End With
+            MsgBox("File format error", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
             Exit Sub
         End If
         Dim bm As New Bitmap(SizeW, SizeH)
@@ -313,8 +308,7 @@ Public Class MainForm2
             RecalculateOffsets()
         Catch ex As Exception
 
-            With MsgBox("Open Error:" + ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
-            End With
+            MsgBox("Open Error:" + ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
         Finally
             If ff IsNot Nothing Then
                 ff.Close()
@@ -349,8 +343,7 @@ Public Class MainForm2
             FF.Write(F.Data, 0, F.Data.Length)
 
         Catch ex As Exception
-            With MsgBox("Failed to Export Resource File(vtftres format)", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
-            End With
+            MsgBox("Failed to Export Resource File(vtftres format)", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
 
         Finally
             If FF IsNot Nothing Then FF.Close()
@@ -411,8 +404,7 @@ Public Class MainForm2
                 FS.Write(tmp.Data, 0, tmp.Data.Length)
             Next
         Catch ex As Exception
-            With MsgBox("File Save Error." + vbNewLine + "File is not saved.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
-            End With
+            MsgBox("File Save Error." + vbNewLine + "File is not saved.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
 
         Finally
             If FS IsNot Nothing Then FS.Close()
@@ -444,8 +436,7 @@ Public Class MainForm2
             FF.Read(buffer, 0, 3)
             magic = System.Text.ASCIIEncoding.ASCII.GetString(buffer)
             If magic <> tmp.Ext Then
-                With MsgBox("File Type Mismatch", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
-                End With
+                MsgBox("File Type Mismatch", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
                 FF.Close()
                 Exit Sub
             End If
@@ -466,8 +457,7 @@ Public Class MainForm2
             RecalculateOffsets()
 
         Catch ex As Exception
-            With MsgBox("Failed to replace your resource" + vbNewLine + "Check your resource files.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
-            End With
+            MsgBox("Failed to replace your resource" + vbNewLine + "Check your resource files.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
         Finally
             If FF IsNot Nothing Then FF.Close()
         End Try
