@@ -6,12 +6,12 @@ Public Class ImageConverterForm
     Private ImageName As String
 
     Private Sub OpenImageButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenImageButton.Click
-        Dim OF1 As New OpenFileDialog
-        OF1.Filter = "Image Files|*.bmp;*.png;*.jpg;*.gif"
-        If OF1.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
+        Dim openDialog As New OpenFileDialog
+        openDialog.Filter = "Image Files|*.bmp;*.png;*.jpg;*.gif"
+        If openDialog.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
         Try
-            PreviewPicture.Image = New Bitmap(OF1.FileName)
-            ImageName = IO.Path.GetFileNameWithoutExtension(OF1.FileName)
+            PreviewPicture.Image = New Bitmap(openDialog.FileName)
+            ImageName = IO.Path.GetFileNameWithoutExtension(openDialog.FileName)
         Catch ex As Exception
             MsgBox("Open Error:" + ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error")
         End Try

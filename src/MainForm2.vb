@@ -16,12 +16,12 @@ Public Class MainForm2
     ''' empty.
     ''' </summary>
     Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenButton.Click
-        Dim FF As New OpenFileDialog
-        FF.Filter = "VTFT Resource File (.vtftres)|*.vtftres"
-        If FF.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
-        Dim DataLen As Byte
+        Dim openDialog As New OpenFileDialog
+        openDialog.Filter = "VTFT Resource File (.vtftres)|*.vtftres"
+        If openDialog.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
+        Dim fieldLen As Byte
         Dim FS As IO.FileStream = Nothing
-        FS = New IO.FileStream(FF.FileName, IO.FileMode.Open, IO.FileAccess.Read)
+        FS = New IO.FileStream(openDialog.FileName, IO.FileMode.Open, IO.FileAccess.Read)
         ' Skips the 7-byte header that save writes ("VRF" plus four bytes).
         FS.Seek(7, IO.SeekOrigin.Begin)
         Dim ok As Boolean
@@ -48,14 +48,14 @@ Public Class MainForm2
             TM.DataOffset = BitConverter.ToUInt32(tmp4, 0)
             FS.Read(tmp4, 0, 4)
             TM.DataLen = BitConverter.ToUInt32(tmp4, 0)
-            DataLen = FS.ReadByte
-            ReDim Preserve tmp(DataLen - 1)
-            FS.Read(tmp, 0, DataLen)
+            fieldLen = FS.ReadByte
+            ReDim Preserve tmp(fieldLen - 1)
+            FS.Read(tmp, 0, fieldLen)
 
             TM.Name = System.Text.ASCIIEncoding.ASCII.GetString(tmp)
-            DataLen = FS.ReadByte
+            fieldLen = FS.ReadByte
             ' The extension is always stored as exactly 3 bytes.
-            If DataLen <> &H3 Then Check = False
+            If fieldLen <> &H3 Then Check = False
             ReDim Preserve tmp(2)
             FS.Read(tmp, 0, 3)
             TM.Ext = System.Text.ASCIIEncoding.ASCII.GetString(tmp)
@@ -175,14 +175,13 @@ Public Class MainForm2
 
         FORM_Viewer.PictureBox1.Image = bm
         With FORM_Viewer
-            Dim XC, YC As Integer
-            ' YC is one border width and XC the caption height, both taken from the gap between
-            ' outer and client size. The window is sized to leave 12 pixels on every side of the
-            ' picture box.
-            YC = (.Width - .ClientSize.Width) / 2
-            XC = .Height - .ClientSize.Height - 2 * YC
-            .Width = YC + 12 + .PictureBox1.Width + 12 + YC
-            .Height = XC + YC + 12 + .PictureBox1.Height + 12 + YC
+            Dim captionHeight, borderWidth As Integer
+            ' Both are taken from the gap between outer and client size. The window is sized to leave
+            ' 12 pixels on every side of the picture box.
+            borderWidth = (.Width - .ClientSize.Width) / 2
+            captionHeight = .Height - .ClientSize.Height - 2 * borderWidth
+            .Width = borderWidth + 12 + .PictureBox1.Width + 12 + borderWidth
+            .Height = captionHeight + borderWidth + 12 + .PictureBox1.Height + 12 + borderWidth
         End With
 
         FORM_Viewer.ShowDialog()
@@ -206,11 +205,11 @@ Public Class MainForm2
     ''' </summary>
     Public Sub RecalculateOffsets()
         If Entries.Count = 0 Then Exit Sub
-        Dim NamesLen As Integer = 0
+        Dim directoryLen As Integer = 0
         For ii As Integer = 0 To Entries.Count - 1
-            NamesLen += 15 + Entries(ii).Name.Length
+            directoryLen += 15 + Entries(ii).Name.Length
         Next
-        Entries(0).DataOffset = 7 + NamesLen
+        Entries(0).DataOffset = 7 + directoryLen
         For ii As Integer = 1 To Entries.Count - 1
             Entries(ii).DataOffset = Entries(ii - 1).DataOffset + Entries(ii - 1).Data.Length
         Next
@@ -261,8 +260,8 @@ Public Class MainForm2
     End Sub
 
     Private Sub btnImageToRes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImageToResButton.Click
-        Dim SSF2 As New ImageConverterForm
-        SSF2.ShowDialog()
+        Dim converter As New ImageConverterForm
+        converter.ShowDialog()
 
     End Sub
 
@@ -272,16 +271,16 @@ Public Class MainForm2
     ''' RecalculateOffsets replaces the stored offset.
     ''' </summary>
     Private Sub btnImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportButton.Click
-        Dim OF7 As New OpenFileDialog
-        OF7.Filter = "Bitmap File|*.bmp"
-        OF7.Multiselect = False
-        If OF7.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
+        Dim openDialog As New OpenFileDialog
+        openDialog.Filter = "Bitmap File|*.bmp"
+        openDialog.Multiselect = False
+        If openDialog.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
         Dim ff As IO.FileStream = Nothing
         Dim len As Integer
         Dim tmp As New CodeEntry
         Dim tmpA() As Byte = Nothing
         Try
-            ff = New IO.FileStream(OF7.FileName, IO.FileMode.Open, IO.FileAccess.Read)
+            ff = New IO.FileStream(openDialog.FileName, IO.FileMode.Open, IO.FileAccess.Read)
             ReDim Preserve tmpA(2)
             ff.Read(tmpA, 0, 3)
             tmp.Ext = System.Text.ASCIIEncoding.ASCII.GetString(tmpA)
@@ -421,17 +420,17 @@ Public Class MainForm2
 
         Dim selectedindex As Integer = ResourceGrid.SelectedRows(0).Cells("colID").Value
 
-        Dim OF5 As New OpenFileDialog
-        OF5.Filter = "Bitmap File|*.bmp"
-        OF5.Multiselect = False
-        If OF5.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
+        Dim openDialog As New OpenFileDialog
+        openDialog.Filter = "Bitmap File|*.bmp"
+        openDialog.Multiselect = False
+        If openDialog.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
         Dim FF As IO.FileStream = Nothing
         Dim tmp As CodeEntry = Entries(selectedindex)
         Dim tmp2 As New CodeEntry
         Dim buffer() As Byte = Nothing
         Dim magic As String
         Try
-            FF = New IO.FileStream(OF5.FileName, IO.FileMode.Open, IO.FileAccess.Read)
+            FF = New IO.FileStream(openDialog.FileName, IO.FileMode.Open, IO.FileAccess.Read)
             ReDim Preserve buffer(2)
             FF.Read(buffer, 0, 3)
             magic = System.Text.ASCIIEncoding.ASCII.GetString(buffer)
